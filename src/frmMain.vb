@@ -23,4 +23,25 @@ Public Class frmMain
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         Me.Close()
     End Sub
+
+    ' Uploads the document on BW1, so that the window stays live until it is done.
+    Private Sub UploadDoc(ByVal FileName As String)
+        BW1.RunWorkerAsync(FileName)
+    End Sub
+
+    Private Sub BW1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BW1.DoWork
+        Dim Service As New DocumentsService("Google Doc Uploader")
+        Service.setUserCredentials(My.Settings.GUser, Crypt(My.Settings.GPass))
+        Service.UploadDocument(e.Argument.ToString, Nothing)
+        e.Result = e.Argument
+    End Sub
+
+    Private Sub BW1_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BW1.RunWorkerCompleted
+        If e.Error Is Nothing Then
+            MsgBox("Uploaded " & e.Result.ToString, MsgBoxStyle.Information, Me.Text)
+        Else
+            MsgBox(e.Error.Message, MsgBoxStyle.Critical, Me.Text)
+        End If
+        Me.Close()
+    End Sub
 End Class
