@@ -8,11 +8,11 @@ Public Class frmMain
         If My.Settings.GUser = "" Or My.Settings.GPass = "" Then
             frmSecurity.ShowDialog()
         End If
-        If My.Application.CommandLineArgs(0).ToString = "" Then
+        If My.Application.CommandLineArgs(0) = "" Then
             Exit Sub
         Else
             MenuStrip1.Hide()
-            UploadDoc(My.Application.CommandLineArgs(0).ToString)
+            UploadDoc(My.Application.CommandLineArgs(0))
         End If
     End Sub
 
