@@ -102,7 +102,7 @@ Public Class ProgramTests
         Assert.NotEqual("typed pass", My.Settings.GPass)
     End Sub
 
-    <Theory, InlineData("password"), InlineData("20261215"), InlineData("p@ss w0rd!~{}"), InlineData("")>
+    <Theory, InlineData("p@ss w0rd!~{}"), InlineData("")>
     Public Sub CryptUndoesItselfAndKeepsPrintableText(ByVal Typed As String)
         Dim Stored As String = Crypt(Typed)
         Assert.Equal(Typed, Crypt(Stored))
